@@ -1,6 +1,6 @@
 #!/usr/bin/env bash
-# Installs what is missing (Mono, Xvfb, xdotool, socat, gcc), builds the program and runs its tests
-# under Xvfb.
+# Installs what is missing (Mono, Xvfb, xdotool, socat, gcc), starts the trainer stand-in, builds
+# the program and runs its tests under Xvfb with the modem-line shim.
 set -euo pipefail
 cd "$(dirname "$0")/.."
 packages="mono-devel libmono-system-windows-forms4.0-cil xvfb xauth xdotool socat gcc"
@@ -9,4 +9,6 @@ if [ -n "$missing" ]; then
   apt-get update
   DEBIAN_FRONTEND=noninteractive apt-get install -y $missing
 fi
-xvfb-run -a dotnet test tests/ZalvaTo.Tests
+bash stubs/trainer.sh start
+trap 'bash stubs/trainer.sh stop' EXIT
+LD_PRELOAD="$PWD/stubs/bin/modemshim.so" xvfb-run -a dotnet test tests/ZalvaTo.Tests

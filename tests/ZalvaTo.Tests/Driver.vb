@@ -26,23 +26,31 @@ Module Driver
 
     ''' <summary>Pumps until the status shows the text and no step is waiting to run.</summary>
     Public Sub WaitForStatus(form As SerComm, status As String)
+        PumpUntil(Function() form.StatusLbl.Text = status AndAlso Not form.Actiontmr.Enabled)
+        Assert.Equal(status, form.StatusLbl.Text)
+    End Sub
+
+    Public Sub PumpUntil(done As Func(Of Boolean))
         Dim limit = Date.Now.AddSeconds(20)
-        Do Until (form.StatusLbl.Text = status AndAlso Not form.Actiontmr.Enabled) OrElse Date.Now > limit
+        Do Until done() OrElse Date.Now > limit
             Application.DoEvents()
             Threading.Thread.Sleep(5)
         Loop
     End Sub
 
-    ''' <summary>Answers the next message box with the given button; the function tells whether it came.</summary>
-    Public Function AnswerMessageBox(answer As DialogResult) As Func(Of Boolean)
+    ''' <summary>
+    ''' Acts on the next form of that type once it shows, while it waits for a person; the function
+    ''' tells whether it came.
+    ''' </summary>
+    Public Function WhenShown(typeName As String, act As Action(Of Form)) As Func(Of Boolean)
         Dim seen = False
         Dim tmr As New Timer With {.Interval = 50, .Enabled = True}
         AddHandler tmr.Tick, Sub()
                                  For Each f As Form In Application.OpenForms
-                                     If f.GetType().Name = "MessageBoxForm" Then
+                                     If f.GetType().Name = typeName AndAlso f.Visible Then
                                          seen = True
                                          tmr.Dispose()
-                                         f.DialogResult = answer
+                                         act(f)
                                          Exit For
                                      End If
                                  Next
@@ -50,9 +58,18 @@ Module Driver
         Return Function() seen
     End Function
 
-    Public Function GetField(form As Object, name As String) As Object
-        Return form.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form)
+    Public Function AnswerMessageBox(answer As DialogResult) As Func(Of Boolean)
+        Return WhenShown("MessageBoxForm", Sub(f) f.DialogResult = answer)
     End Function
+
+    ''' <summary>Loads a HEX file with double quotes and CR LF line ends into the buffer.</summary>
+    Public Sub LoadHexFile(form As SerComm, hexFile As String)
+        File.WriteAllText(hexFile, """:0300000002003EBB""" & vbCrLf & """:00000001FF""" & vbCrLf)
+        SetField(form, "SrcFile", hexFile)
+        SetField(form, "SrcFileName", Path.GetFileName(hexFile))
+        RunStep(form, 2)
+        WaitForStatus(form, "File loaded to buffer.")
+    End Sub
 
     Public Sub SetField(form As Object, name As String, value As Object)
         form.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(form, value)

@@ -9,14 +9,6 @@ Public Class FileJobTests
         File.Delete(HexFile)
     End Sub
 
-    Private Sub LoadHexFile()
-        File.WriteAllText(HexFile, """:0300000002003EBB""" & vbCrLf & """:00000001FF""" & vbCrLf)
-        SetField(Main, "SrcFile", HexFile)
-        SetField(Main, "SrcFileName", "zalvato-test.hex")
-        RunStep(Main, 2)
-        WaitForStatus(Main, "File loaded to buffer.")
-    End Sub
-
     <Fact>
     Public Sub StartShowsThePortFileSettings()
         WritePortFile("COM7", 9600, 7, 2, 2)
@@ -41,7 +33,7 @@ Public Class FileJobTests
     Public Sub LoadDropsDoubleQuotesAndEndsLinesWithCR()
         WritePortFile("COM7", 9600, 8, 0, 1)
         Main = StartMainForm()
-        LoadHexFile()
+        LoadHexFile(Main, HexFile)
         Assert.Equal(":0300000002003EBB" & vbCr & ":00000001FF" & vbCr, Main.HexRTB.Text)
         Assert.Equal(Main.Tag & "zalvato-test.hex", Main.Text)
         Assert.True(Main.MnuFileSave.Enabled AndAlso Main.MnuFileSaveAs.Enabled)
@@ -51,7 +43,7 @@ Public Class FileJobTests
     Public Sub SaveEmptiesTheFileAndWritesTheBuffer()
         WritePortFile("COM7", 9600, 8, 0, 1)
         Main = StartMainForm()
-        LoadHexFile()
+        LoadHexFile(Main, HexFile)
         Main.MnuFileSave.PerformClick()
         WaitForStatus(Main, "Buffer saved to file.")
         Assert.Equal(Main.HexRTB.Text, File.ReadAllText(HexFile))
@@ -61,7 +53,7 @@ Public Class FileJobTests
     Public Sub ClearBufferAsksFirst()
         WritePortFile("COM7", 9600, 8, 0, 1)
         Main = StartMainForm()
-        LoadHexFile()
+        LoadHexFile(Main, HexFile)
         Dim asked = AnswerMessageBox(DialogResult.No)
         Main.MnuActClrBuf.PerformClick()
         Assert.True(asked())
