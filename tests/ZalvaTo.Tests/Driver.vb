@@ -18,6 +18,10 @@ Module Driver
         Return main
     End Function
 
+    Public Function Labels(form As SerComm) As String()
+        Return {form.COMlbl.Text, form.BRLbl.Text, form.DBLbl.Text, form.PLbl.Text, form.SBLbl.Text}
+    End Function
+
     Public Function DesignerTitle() As String
         Using form As New SerComm
             Return form.Text

@@ -13,7 +13,7 @@ Public Class FileJobTests
     Public Sub StartShowsThePortFileSettings()
         WritePortFile("COM7", 9600, 7, 2, 2)
         Main = StartMainForm()
-        Assert.Equal({"COM7", "9600", "7", "Even", "2"}, {Main.COMlbl.Text, Main.BRLbl.Text, Main.DBLbl.Text, Main.PLbl.Text, Main.SBLbl.Text})
+        Assert.Equal({"COM7", "9600", "7", "Even", "2"}, Labels(Main))
         Assert.Equal("Buffer cleared.", Main.StatusLbl.Text)
         Assert.Equal(DesignerTitle(), Main.Text)
         Assert.Equal("Version:1.0.0", Main.VerLbl.Text)
@@ -25,7 +25,7 @@ Public Class FileJobTests
         Dim told = AnswerMessageBox(DialogResult.OK)
         Main = StartMainForm()
         Assert.True(told())
-        Assert.Equal({"COM2", "2400", "8", "None", "1"}, {Main.COMlbl.Text, Main.BRLbl.Text, Main.DBLbl.Text, Main.PLbl.Text, Main.SBLbl.Text})
+        Assert.Equal({"COM2", "2400", "8", "None", "1"}, Labels(Main))
         Assert.Equal({"COM2", "2400", "8", "0", "1"}, File.ReadAllLines(PortFile).Skip(1))
     End Sub
 

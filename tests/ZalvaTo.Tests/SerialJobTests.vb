@@ -24,10 +24,6 @@ Public Class SerialJobTests
         File.Delete(HexFile)
     End Sub
 
-    Private Function Labels() As String()
-        Return {Main.COMlbl.Text, Main.BRLbl.Text, Main.DBLbl.Text, Main.PLbl.Text, Main.SBLbl.Text}
-    End Function
-
     <Fact>
     Public Sub OpenClosePortFollowsTheLabel()
         Start(Port)
@@ -99,7 +95,7 @@ Public Class SerialJobTests
                                  dlg.ApplyBtn.PerformClick()
                              End Sub)
         Main.MnuActChgPort.PerformClick()
-        Assert.Equal({Port, "4800", "7", "Odd", "2"}, Labels())
+        Assert.Equal({Port, "4800", "7", "Odd", "2"}, Labels(Main))
         Assert.Equal({Port, "4800", "7", "1", "2"}, File.ReadAllLines(PortFile).Skip(1))
         Dim shown As String() = Nothing
         WhenShown("PortDlg", Sub(f)
