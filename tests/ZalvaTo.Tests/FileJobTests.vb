@@ -9,6 +9,12 @@ Public Class FileJobTests
         File.Delete(HexFile)
     End Sub
 
+    Private Sub StartAndLoad()
+        WritePortFile("COM7", 9600, 8, 0, 1)
+        Main = StartMainForm()
+        LoadHexFile(Main, HexFile)
+    End Sub
+
     <Fact>
     Public Sub StartShowsThePortFileSettings()
         WritePortFile("COM7", 9600, 7, 2, 2)
@@ -31,9 +37,7 @@ Public Class FileJobTests
 
     <Fact>
     Public Sub LoadDropsDoubleQuotesAndEndsLinesWithCR()
-        WritePortFile("COM7", 9600, 8, 0, 1)
-        Main = StartMainForm()
-        LoadHexFile(Main, HexFile)
+        StartAndLoad()
         Assert.Equal(":0300000002003EBB" & vbCr & ":00000001FF" & vbCr, Main.HexRTB.Text)
         Assert.Equal(Main.Tag & "zalvato-test.hex", Main.Text)
         Assert.True(Main.MnuFileSave.Enabled AndAlso Main.MnuFileSaveAs.Enabled)
@@ -41,9 +45,7 @@ Public Class FileJobTests
 
     <Fact>
     Public Sub SaveEmptiesTheFileAndWritesTheBuffer()
-        WritePortFile("COM7", 9600, 8, 0, 1)
-        Main = StartMainForm()
-        LoadHexFile(Main, HexFile)
+        StartAndLoad()
         Main.MnuFileSave.PerformClick()
         WaitForStatus(Main, "Buffer saved to file.")
         Assert.Equal(Main.HexRTB.Text, File.ReadAllText(HexFile))
@@ -51,9 +53,7 @@ Public Class FileJobTests
 
     <Fact>
     Public Sub ClearBufferAsksFirst()
-        WritePortFile("COM7", 9600, 8, 0, 1)
-        Main = StartMainForm()
-        LoadHexFile(Main, HexFile)
+        StartAndLoad()
         Dim asked = AnswerMessageBox(DialogResult.No)
         Main.MnuActClrBuf.PerformClick()
         Assert.True(asked())
