@@ -10,5 +10,9 @@ if [ -n "$missing" ]; then
   DEBIAN_FRONTEND=noninteractive apt-get install -y $missing
 fi
 bash stubs/trainer.sh start
-trap 'bash stubs/trainer.sh stop' EXIT
-LD_PRELOAD="$PWD/stubs/bin/modemshim.so" xvfb-run -a dotnet test tests/ZalvaTo.Tests
+# Xvfb picks a free display itself and writes its number once it is ready.
+display=$(mktemp)
+Xvfb -displayfd 3 -screen 0 1024x768x24 3>"$display" >/dev/null 2>&1 & xvfb=$!
+trap 'kill $xvfb; rm -f "$display"; bash stubs/trainer.sh stop' EXIT
+while [ ! -s "$display" ]; do sleep 0.1; done
+DISPLAY=:$(cat "$display") LD_PRELOAD="$PWD/stubs/bin/modemshim.so" dotnet test tests/ZalvaTo.Tests
