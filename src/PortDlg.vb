@@ -77,7 +77,8 @@ Public Class PortDlg
         SBCmb.Enabled = True
         SBCmb.SelectedItem = CStr(PortSB)
         ApplyBtn.Enabled = True
-        PortCmb.SelectedIndex = 0
+        ' The first port is picked only when the saved port is not listed.
+        If PortCmb.SelectedIndex = -1 Then PortCmb.SelectedIndex = 0
         PortCmb.Focus()
     End Sub
 End Class

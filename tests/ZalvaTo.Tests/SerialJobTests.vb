@@ -84,9 +84,15 @@ Public Class SerialJobTests
 
     <Fact>
     Public Sub ChangePortSettingsAppliesAndResets()
-        Start(Port)
+        ' A second name for the stand-in's port, so that one of the two is not the first port listed.
+        Dim other = Port & "-2"
+        Process.Start("ln", $"-sf {Port} {other}").WaitForExit()
+        Dim saved = Ports.SerialPort.GetPortNames().Last(Function(p) p = Port OrElse p = other)
+        Start(saved)
+        Dim opened As String = Nothing
         WhenShown("PortDlg", Sub(f)
                                  Dim dlg = DirectCast(f, PortDlg)
+                                 opened = dlg.PortCmb.Text
                                  dlg.PortCmb.SelectedItem = Port
                                  dlg.BRCmb.SelectedItem = "4800"
                                  dlg.DBCmb.SelectedItem = "7"
@@ -95,6 +101,8 @@ Public Class SerialJobTests
                                  dlg.ApplyBtn.PerformClick()
                              End Sub)
         Main.MnuActChgPort.PerformClick()
+        File.Delete(other)
+        Assert.Equal(saved, opened)
         Assert.Equal({Port, "4800", "7", "Odd", "2"}, Labels(Main))
         Assert.Equal({Port, "4800", "7", "1", "2"}, File.ReadAllLines(PortFile).Skip(1))
         Dim shown As String() = Nothing
