@@ -260,6 +260,8 @@ L0:
                 ' Bytes that arrived before the upload are thrown away so they do not come before
                 ' the received file.
                 SerPort.DiscardInBuffer()
+                ' The window keeps working while the upload waits, so Upload is off until it ends.
+                MnuFileUL.Enabled = False
                 HexStr = ""
                 TS = ""
                 EOS = False
@@ -270,6 +272,7 @@ L0:
                 SerPort.RtsEnable = False
                 If SerPort.IsOpen = True Then
                     MnuFileDL.Enabled = True
+                    MnuFileUL.Enabled = True
                 End If
                 MnuFileSave.Enabled = True
                 MnuFileSaveAs.Enabled = True
@@ -294,14 +297,18 @@ L0:
     End Sub
 
     ''' <summary>
-    ''' Reads one byte at a time until the end record arrives. ReadTimeout is -1, so ReadByte waits
-    ''' with no limit; only the end record or an error ends the loop, and any error ends as "Upload
-    ''' cancelled."
+    ''' Reads one byte at a time until the end record arrives. While no byte is waiting the window
+    ''' keeps working, so closing the port ends the loop with an error; only the end record or an
+    ''' error ends the loop, and any error ends as "Upload cancelled."
     ''' </summary>
     Private Sub ReadSerial()
         On Error GoTo L0
         SerPort.RtsEnable = True
         Do While EOS = False
+            Do While SerPort.BytesToRead = 0
+                Application.DoEvents()
+                Threading.Thread.Sleep(10)
+            Loop
             TempStr = SerPort.ReadByte
             HexStr = HexStr + Chr(TempStr)
             If HexStr <> "" And StatusLst.SelectedIndex <> 11 Then

@@ -83,6 +83,25 @@ Public Class SerialJobTests
     End Sub
 
     <Fact>
+    Public Sub UploadLeavesTheWindowWorkingAndClosingThePortCancelsIt()
+        Start(Port)
+        Main.MnuActOCPort.PerformClick()
+        Dim waiting As String = Nothing
+        WhenShown("SerComm", Sub(f)
+                                 waiting = Main.StatusLbl.Text
+                                 Main.MnuActOCPort.PerformClick()
+                             End Sub)
+        Task.Run(Sub()
+                     ' Ends a read that blocks the window, so that a failing test does not hang.
+                     Threading.Thread.Sleep(10000)
+                     If waiting Is Nothing Then File.WriteAllText(TrainerEnd, ":00000001FF" & vbCrLf)
+                 End Sub)
+        Main.MnuFileUL.PerformClick()
+        WaitForStatus(Main, "Upload cancelled.")
+        Assert.Equal("Ready for upload . . .", waiting)
+    End Sub
+
+    <Fact>
     Public Sub ChangePortSettingsAppliesAndResets()
         ' A second name for the stand-in's port, so that one of the two is not the first port listed.
         Dim other = Port & "-2"
