@@ -86,6 +86,8 @@ Public Class SerComm
         PortP = Val(PR.ReadLine)
         PortSB = Val(PR.ReadLine)
         PR.Close()
+        ' Reading past the end gives no error, so a file cut short shows as stop bits 0.
+        If PortSB = 0 Then Err.Raise(62)
         Exit Sub
 L0:
         Err.Clear()

@@ -25,9 +25,12 @@ Public Class FileJobTests
         Assert.Equal("Version:1.0.0", Main.VerLbl.Text)
     End Sub
 
-    <Fact>
-    Public Sub StartWithoutPortFileSaysSoAndWritesTheDefaults()
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub StartWithoutAWholePortFileSaysSoAndWritesTheDefaults(cutShort As Boolean)
         File.Delete(PortFile)
+        If cutShort Then File.WriteAllLines(PortFile, {"Caution", "COM7", "9600"})
         Dim told = AnswerMessageBox(DialogResult.OK)
         Main = StartMainForm()
         Assert.True(told())
