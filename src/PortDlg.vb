@@ -40,7 +40,8 @@ Public Class PortDlg
         PCmb.SelectedIndex = CInt(CStr(PortP))
         SBCmb.SelectedItem = CStr(PortSB)
         PortCmb.Focus()
-        ApplyBtn.Enabled = True
+        ' With no ports listed there is no port to apply.
+        ApplyBtn.Enabled = PortCmb.Items.Count > 0
     End Sub
 
     ''' <summary>

@@ -203,9 +203,11 @@ L0:
         Exit Sub
 L0:
         Select Case Err.Number
-            ' Error 57 gets a message. Other errors are cleared without any message.
+            ' Error 57 gets its own message, other errors their description.
             Case 57
                 MsgBox(COMlbl.Text + " does not exist. Please select the correct port number using the 'Change Port Settings' option.", vbCritical)
+            Case Else
+                MsgBox(Err.Description, vbCritical)
         End Select
         Err.Clear()
     End Sub
