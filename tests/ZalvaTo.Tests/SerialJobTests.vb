@@ -87,6 +87,8 @@ Public Class SerialJobTests
         Start(Port)
         Main.MnuActOCPort.PerformClick()
         Dim waiting As String = Nothing
+        ' The main form is shown already, so this acts on the next tick: one that comes while the
+        ' upload waits only if the window keeps working.
         WhenShown("SerComm", Sub(f)
                                  waiting = Main.StatusLbl.Text
                                  Main.MnuActOCPort.PerformClick()
