@@ -10,9 +10,11 @@ if [ -n "$missing" ]; then
   DEBIAN_FRONTEND=noninteractive apt-get install -y $missing
 fi
 bash stubs/trainer.sh start
-# Xvfb picks a free display itself and writes its number once it is ready.
+# Xvfb picks a free display itself and writes its number once it is ready. With -noreset it does
+# not reset when its last client leaves: Mono opens and closes a first connection before the one it
+# keeps, and a reset at that moment refuses the second ("Could not open display").
 display=$(mktemp)
-Xvfb -displayfd 3 -screen 0 1024x768x24 3>"$display" >/dev/null 2>&1 & xvfb=$!
+Xvfb -displayfd 3 -noreset -screen 0 1024x768x24 3>"$display" >/dev/null 2>&1 & xvfb=$!
 trap 'kill $xvfb; rm -f "$display"; bash stubs/trainer.sh stop' EXIT
 while [ ! -s "$display" ]; do sleep 0.1; done
 DISPLAY=:$(cat "$display") LD_PRELOAD="$PWD/stubs/bin/modemshim.so" dotnet test tests/ZalvaTo.Tests
