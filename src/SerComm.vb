@@ -66,8 +66,7 @@ Public Class SerComm
 
     Private Sub MnuActClrBuf_Click(sender As System.Object, e As System.EventArgs) Handles MnuActClrBuf.Click
         Msg = MsgBox("Are you sure you want to clear the buffer?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
-        ' 6 is vbYes.
-        If Msg = 6 Then
+        If Msg = vbYes Then
             UpdateStatus(0)
         End If
     End Sub
@@ -124,9 +123,8 @@ L0:
             ' Each buffer is 1441792 bytes, which is 1408 KiB.
             .ReadBufferSize = 1441792
             .WriteBufferSize = 1441792
-            ' -1 is SerialPort.InfiniteTimeout, so reads and writes block until they finish.
-            .ReadTimeout = -1
-            .WriteTimeout = -1
+            .ReadTimeout = SerialPort.InfiniteTimeout
+            .WriteTimeout = SerialPort.InfiniteTimeout
         End With
         ' The file is cut to empty and then appended to, so it only ever holds the current
         ' settings.
