@@ -22,13 +22,13 @@ Public Class PortDlg
 
     Private Sub ApplyBtn_Click(sender As Object, e As EventArgs) Handles ApplyBtn.Click
         PortNumber = PortCmb.Text
-        PortBR = CInt(Val(BRCmb.Text))
-        PortDB = CInt(Val(DBCmb.Text))
+        PortBR = Val(BRCmb.Text)
+        PortDB = Val(DBCmb.Text)
         ' The parity index is stored rather than its text, so the list order None, Odd, Even,
         ' Mark, Space must not change.
         PortP = PCmb.SelectedIndex
-        ' CInt rounds half to even, so a "1.5" stop bits choice is stored as 2.
-        PortSB = CInt(Val(SBCmb.Text))
+        ' The conversion to Integer rounds half to even, so a "1.5" stop bits choice is stored as 2.
+        PortSB = Val(SBCmb.Text)
         SerComm.UpdatePortSettings()
         Close()
     End Sub
@@ -37,7 +37,7 @@ Public Class PortDlg
         PortCmb.SelectedItem = PortNumber
         BRCmb.SelectedItem = CStr(PortBR)
         DBCmb.SelectedItem = CStr(PortDB)
-        PCmb.SelectedIndex = CInt(CStr(PortP))
+        PCmb.SelectedIndex = PortP
         SBCmb.SelectedItem = CStr(PortSB)
         PortCmb.Focus()
         ' With no ports listed there is no port to apply.
@@ -48,7 +48,6 @@ Public Class PortDlg
     ''' This runs on load and on Refresh, so the port list is rebuilt from scratch each time.
     ''' </summary>
     Private Sub PortDlg_Load(sender As Object, e As EventArgs) Handles MyBase.Load, RefreshBtn.Click
-        Dim ports As String() = SerialPort.GetPortNames()
         PortCmb.Enabled = False
         BRCmb.Enabled = False
         DBCmb.Enabled = False
@@ -58,13 +57,13 @@ Public Class PortDlg
         ' stay usable.
         ApplyBtn.Enabled = False
         PortCmb.Items.Clear()
-        For Each port As String In ports
+        For Each port As String In SerialPort.GetPortNames()
             PortCmb.Items.Add(port)
         Next port
         If PortCmb.Items.Count > 0 Then
             '   Populating controls
         Else
-            Msg = CStr(CInt(MsgBox("No COM ports available. Please check the connections and click 'Refresh' to scan for available COM ports.", MsgBoxStyle.Exclamation)))
+            Msg = MsgBox("No COM ports available. Please check the connections and click 'Refresh' to scan for available COM ports.", MsgBoxStyle.Exclamation)
             Return
         End If
         PortCmb.Enabled = True
