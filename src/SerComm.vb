@@ -12,7 +12,6 @@ Public Class SerComm
     Dim TempStr As String
     Dim HexStr As String
     Dim EOS As Boolean = False
-    Dim TS As String
     Dim I As Integer
     Dim FileState As Integer
 
@@ -78,7 +77,7 @@ Public Class SerComm
     Private Sub GetPortInfo()
         On Error GoTo L0
         PR = My.Computer.FileSystem.OpenTextFileReader(PortFile)
-        TempStr = PR.ReadLine
+        PR.ReadLine()
         PortNumber = PR.ReadLine
         PortBR = Val(PR.ReadLine)
         PortDB = Val(PR.ReadLine)
@@ -265,7 +264,6 @@ L0:
                 ' The window keeps working while the upload waits, so Upload is off until it ends.
                 MnuFileUL.Enabled = False
                 HexStr = ""
-                TS = ""
                 EOS = False
                 ReadSerial()
             Case 11
@@ -311,8 +309,7 @@ L0:
                 Application.DoEvents()
                 Threading.Thread.Sleep(10)
             Loop
-            TempStr = SerPort.ReadByte
-            HexStr = HexStr + Chr(TempStr)
+            HexStr = HexStr + Chr(SerPort.ReadByte)
             If HexStr <> "" And StatusLst.SelectedIndex <> 11 Then
                 UpdateStatus(11)
             End If
@@ -321,8 +318,7 @@ L0:
                 ' Takes the 11 characters just before the newest one. At length 20 it covers
                 ' characters 9 to 19, so ":00000001FF" is seen only once one more byte, such as a
                 ' line end, has arrived.
-                TS = Mid(HexStr, Len(HexStr) - 11, 11)
-                If TS = ":00000001FF" Then
+                If Mid(HexStr, Len(HexStr) - 11, 11) = ":00000001FF" Then
                     EOS = True
                 End If
             End If
